@@ -1,0 +1,122 @@
+Imports DevExpress.XtraEditors
+
+Public Class SpeechTests
+    Private Const GoForward = "/usr/share/pocketsphinx/test/data/goforward.raw"
+
+    ''' <summary>Adds the lines to the list through the form's own button.</summary>
+    Private Shared Sub AddLines(form As Form, ParamArray texts As String())
+        For Each line In texts
+            Find(Of MemoEdit)(form, "TxtBox").Text = line
+            Press(form, "DoAddParamBtn")
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub ChoosingAFileFillsItsPathAndFormat()
+        Dim audio = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".PCM")
+        File.Copy(GoForward, audio)
+        Using form = OpenForm()
+            Dim pathBox = Find(Of ButtonEdit)(form, "FilePathBox")
+            Answering(Sub() pathBox.Controls.OfType(Of Button)().Single(Function(button) button.Text = "选择文件").PerformClick(), audio)
+            Assert.Equal(audio, pathBox.Text)
+            Assert.Equal("PCM", Find(Of ButtonEdit)(form, "FormatBox").Text)
+            Assert.True(Directory.Exists(Path.Combine(ProgramFolder, "Import")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RecognitionShowsTheTextOrTheServicesError()
+        Using form = OpenForm()
+            Find(Of ButtonEdit)(form, "FilePathBox").Text = GoForward
+            Find(Of ButtonEdit)(form, "FormatBox").Text = "PCM"
+            Press(form, "DoAsrBtn")
+            Assert.Equal("go forward ten meters", Find(Of MemoEdit)(form, "TextBox").Text)
+            Find(Of ButtonEdit)(form, "FormatBox").Text = "wav"
+            Press(form, "DoAsrBtn")
+            Assert.Equal("3301：speech quality error.", Find(Of MemoEdit)(form, "TextBox").Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SimpleSynthesisWritesRealAudioThatPlaysAndStops()
+        Dim name = Guid.NewGuid().ToString("N")
+        Using form = OpenForm(), output As New StringWriter()
+            Dim play = Find(Of PictureEdit)(form, "DoPlayBtn")
+            Assert.Equal({"语音合成数据不能为空！"}, Raise(play, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
+            Find(Of MemoEdit)(form, "TxtBox").Text = "你好，世界"
+            Find(Of ButtonEdit)(form, "SaveFileNameBox").Text = name
+            Assert.Equal({"合成成功！"}, Press(form, "DoTtsBtn"))
+            Dim audio = Path.Combine(ExportFolder, name & ".MP3")
+            Assert.True(Seconds(audio) > 0.5)
+            Console.SetOut(output)
+            Raise(play, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+            Raise(play, "OnMouseClick", New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0))
+            Console.SetOut(New StreamWriter(Console.OpenStandardOutput()) With {.AutoFlush = True})
+            Assert.Matches($"WMPlayer: playing .*{name}\.MP3 \({New FileInfo(audio).Length} bytes\)\s+WMPlayer: stopped", output.ToString())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OneByOneGivesAFileALineAndAllInOneJoinsThem()
+        Dim name = Guid.NewGuid().ToString("N")
+        Using form = OpenForm()
+            AddLines(form, "一", "二二", "三三三")
+            Find(Of ButtonEdit)(form, "SaveFileNameBox").Text = name
+            Assert.Equal({"合成成功！"}, Press(form, "DoAdvTtsByOneBtn"))
+            Dim lines = Directory.GetFiles(ExportFolder, name & "_*.MP3").OrderBy(Function(file) file).ToList()
+            Assert.Equal(3, lines.Count)
+            Assert.All(lines, Sub(line) Assert.True(Seconds(line) > 0.2))
+            Assert.Equal({"合成成功！"}, Press(form, "DoAdvTtsBtn"))
+            Assert.Equal(lines.SelectMany(AddressOf File.ReadAllBytes), File.ReadAllBytes(Path.Combine(ExportFolder, name & ".MP3")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AllInOneWavHasOneHeaderCoveringEveryLine()
+        Dim name = Guid.NewGuid().ToString("N")
+        Using form = OpenForm()
+            Find(Of ImageComboBoxEdit)(form, "aueBox").EditValue = 6
+            AddLines(form, "一", "二二")
+            Find(Of ButtonEdit)(form, "SaveFileNameBox").Text = name
+            Press(form, "DoAdvTtsByOneBtn")
+            Press(form, "DoAdvTtsBtn")
+            Dim lines = Directory.GetFiles(ExportFolder, name & "_*.WAV")
+            Dim wav = File.ReadAllBytes(Path.Combine(ExportFolder, name & ".WAV"))
+            Assert.Equal(44 + lines.Sum(Function(line) New FileInfo(line).Length - 44), wav.Length)
+            Assert.Equal(wav.Length - 8, BitConverter.ToInt32(wav, 4))
+            Assert.Equal(wav.Length - 44, BitConverter.ToInt32(wav, 40))
+            Assert.Equal(lines.Sum(Function(line) Seconds(line)), Seconds(Path.Combine(ExportFolder, name & ".WAV")), 2)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MissingNameOrLinesAreReportedAndNothingIsSent()
+        Using form = OpenForm()
+            For Each button In {"DoTtsBtn", "DoAdvTtsBtn", "DoAdvTtsByOneBtn", "DoExportBtn"}
+                Assert.Equal({"输出文件名不能为空！"}, Press(form, button))
+            Next
+            Find(Of ButtonEdit)(form, "SaveFileNameBox").Text = "empty"
+            Assert.Equal({"合成明细不能为空！"}, Press(form, "DoAdvTtsBtn"))
+            Assert.Equal({"合成明细不能为空！"}, Press(form, "DoAdvTtsByOneBtn"))
+            Assert.Equal({"合成明细为空不能导出！"}, Press(form, "DoExportBtn"))
+            Assert.False(Directory.EnumerateFiles(ExportFolder, "empty*").Any())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AWrongSecretKeyFailsSynthesisAndShowsTheTokenError()
+        Dim name = Guid.NewGuid().ToString("N")
+        Using form = OpenForm("wrong")
+            Find(Of MemoEdit)(form, "TxtBox").Text = "你好"
+            Find(Of ButtonEdit)(form, "SaveFileNameBox").Text = name
+            Assert.Equal({"合成失败！请检查配置文件是否配置正确！"}, Press(form, "DoTtsBtn"))
+            AddLines(form, "你好")
+            Assert.Equal({"合成失败！请检查配置文件是否配置正确！"}, Press(form, "DoAdvTtsBtn"))
+            Assert.False(Directory.EnumerateFiles(ExportFolder, name & "*").Any())
+            Find(Of ButtonEdit)(form, "FilePathBox").Text = GoForward
+            Find(Of ButtonEdit)(form, "FormatBox").Text = "PCM"
+            Press(form, "DoAsrBtn")
+            Assert.Equal("invalid_client：unknown client id or secret", Find(Of MemoEdit)(form, "TextBox").Text)
+        End Using
+    End Sub
+End Class
