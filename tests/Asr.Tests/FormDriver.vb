@@ -39,6 +39,14 @@ Public Module FormDriver
         Return Answering(Sub() Find(Of Button)(form, name).PerformClick(), fileNames)
     End Function
 
+    ''' <summary>Sets the voice, speed and text, and adds the line through the form's own button.</summary>
+    Public Sub AddLine(form As Form, voice As Integer, line As String, Optional speed As Integer = 5)
+        Find(Of DevExpress.XtraEditors.ImageComboBoxEdit)(form, "perBox").SelectedIndex = voice
+        Find(Of DevExpress.XtraEditors.TrackBarControl)(form, "spdBox").Value = speed
+        Find(Of DevExpress.XtraEditors.MemoEdit)(form, "TxtBox").Text = line
+        Press(form, "DoAddParamBtn")
+    End Sub
+
     Public Function Answering(action As Action, Optional fileNames As String = Nothing) As List(Of String)
         Dim messages As New List(Of String)
         Using timer As New Timer With {.Interval = 50}

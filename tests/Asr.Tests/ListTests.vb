@@ -5,14 +5,6 @@ Imports Utility.BaiduAi
 
 Public Class ListTests
 
-    ''' <summary>Sets the editors and adds the line through the form's own button.</summary>
-    Private Shared Sub AddLine(form As Form, voice As Integer, line As String, Optional speed As Integer = 5)
-        Find(Of ImageComboBoxEdit)(form, "perBox").SelectedIndex = voice
-        Find(Of TrackBarControl)(form, "spdBox").Value = speed
-        Find(Of MemoEdit)(form, "TxtBox").Text = line
-        Press(form, "DoAddParamBtn")
-    End Sub
-
     ''' <summary>Each row as its two visible cells, "voice|text", as the list shows them.</summary>
     Private Shared Function Rows(form As Form) As String()
         Return Find(Of TreeList)(form, "DataTree").Items.Cast(Of ListViewItem)().Select(Function(row) $"{row.SubItems(0).Text}|{row.SubItems(1).Text}").ToArray()

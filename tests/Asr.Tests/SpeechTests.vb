@@ -3,14 +3,6 @@ Imports DevExpress.XtraEditors
 Public Class SpeechTests
     Private Const GoForward = "/usr/share/pocketsphinx/test/data/goforward.raw"
 
-    ''' <summary>Adds the lines to the list through the form's own button.</summary>
-    Private Shared Sub AddLines(form As Form, ParamArray texts As String())
-        For Each line In texts
-            Find(Of MemoEdit)(form, "TxtBox").Text = line
-            Press(form, "DoAddParamBtn")
-        Next
-    End Sub
-
     <Fact>
     Public Sub ChoosingAFileFillsItsPathAndFormat()
         Dim audio = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".PCM")
@@ -60,7 +52,9 @@ Public Class SpeechTests
     Public Sub OneByOneGivesAFileALineAndAllInOneJoinsThem()
         Dim name = Guid.NewGuid().ToString("N")
         Using form = OpenForm()
-            AddLines(form, "一", "二二", "三三三")
+            AddLine(form, 0, "一")
+            AddLine(form, 0, "二二")
+            AddLine(form, 0, "三三三")
             Find(Of ButtonEdit)(form, "SaveFileNameBox").Text = name
             Assert.Equal({"合成成功！"}, Press(form, "DoAdvTtsByOneBtn"))
             Dim lines = Directory.GetFiles(ExportFolder, name & "_*.MP3").OrderBy(Function(file) file).ToList()
@@ -76,7 +70,8 @@ Public Class SpeechTests
         Dim name = Guid.NewGuid().ToString("N")
         Using form = OpenForm()
             Find(Of ImageComboBoxEdit)(form, "aueBox").EditValue = 6
-            AddLines(form, "一", "二二")
+            AddLine(form, 0, "一")
+            AddLine(form, 0, "二二")
             Find(Of ButtonEdit)(form, "SaveFileNameBox").Text = name
             Press(form, "DoAdvTtsByOneBtn")
             Press(form, "DoAdvTtsBtn")
@@ -110,7 +105,7 @@ Public Class SpeechTests
             Find(Of MemoEdit)(form, "TxtBox").Text = "你好"
             Find(Of ButtonEdit)(form, "SaveFileNameBox").Text = name
             Assert.Equal({"合成失败！请检查配置文件是否配置正确！"}, Press(form, "DoTtsBtn"))
-            AddLines(form, "你好")
+            AddLine(form, 0, "你好")
             Assert.Equal({"合成失败！请检查配置文件是否配置正确！"}, Press(form, "DoAdvTtsBtn"))
             Assert.False(Directory.EnumerateFiles(ExportFolder, name & "*").Any())
             Find(Of ButtonEdit)(form, "FilePathBox").Text = GoForward
