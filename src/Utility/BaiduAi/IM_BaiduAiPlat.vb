@@ -16,11 +16,13 @@ Namespace BaiduAi
         Private Shared ReadOnly Json As New JavaScriptSerializer With {.MaxJsonLength = Integer.MaxValue}
         Private Shared ReadOnly Cuid As String = Environment.MachineName
 
-        Private ReadOnly app_id, app_key, secret_key As String
+        Private ReadOnly app_key, secret_key As String
         Private token As String
 
+        ''' <summary>
+        ''' app_id names the application; the REST calls need only its app_key and secret_key.
+        ''' </summary>
         Public Sub New(app_id As String, app_key As String, secret_key As String)
-            Me.app_id = app_id
             Me.app_key = app_key
             Me.secret_key = secret_key
         End Sub
