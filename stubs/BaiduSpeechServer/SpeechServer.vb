@@ -86,10 +86,10 @@ Public Class SpeechServer
             Dim speech = Path.Combine(work, "speech." & format)
             File.WriteAllBytes(speech, Convert.FromBase64String(CStr(request("speech"))))
             Dim rawType = If(format = "pcm", "-t raw -r 16000 -e signed -b 16 -c 1 ", "")
-            If Run("sox", $"{rawType}""{speech}"" -r 16000 -c 1 -b 16 ""{work}/speech.wav""").Code <> 0 Then
+            If Run("sox", $"{rawType}""{speech}"" -r 16000 -c 1 -b 16 ""{work}/speech16k.wav""").Code <> 0 Then
                 Return JsonAnswer(200, New With {.err_no = 3301, .err_msg = "speech quality error."})
             End If
-            Dim text = Run("pocketsphinx_continuous", $"-infile ""{work}/speech.wav"" -logfn /dev/null").Output.Trim()
+            Dim text = Run("pocketsphinx_continuous", $"-infile ""{work}/speech16k.wav"" -logfn /dev/null").Output.Trim()
             If text = "" Then Return JsonAnswer(200, New With {.err_no = 3301, .err_msg = "no speech found."})
             Return JsonAnswer(200, New With {.err_no = 0, .err_msg = "success.", .result = {text}})
         Finally

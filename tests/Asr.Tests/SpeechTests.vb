@@ -18,12 +18,14 @@ Public Class SpeechTests
 
     <Fact>
     Public Sub RecognitionShowsTheTextOrTheServicesError()
+        Dim wav = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".wav")
+        Process.Start("sox", $"-t raw -r 16000 -e signed -b 16 -c 1 ""{GoForward}"" ""{wav}""").WaitForExit()
         Using form = OpenForm()
-            Find(Of ButtonEdit)(form, "FilePathBox").Text = GoForward
-            Find(Of ButtonEdit)(form, "FormatBox").Text = "PCM"
+            Find(Of ButtonEdit)(form, "FilePathBox").Text = wav
+            Find(Of ButtonEdit)(form, "FormatBox").Text = "wav"
             Press(form, "DoAsrBtn")
             Assert.Equal("go forward ten meters", Find(Of MemoEdit)(form, "TextBox").Text)
-            Find(Of ButtonEdit)(form, "FormatBox").Text = "wav"
+            Find(Of ButtonEdit)(form, "FilePathBox").Text = GoForward
             Press(form, "DoAsrBtn")
             Assert.Equal("3301：speech quality error.", Find(Of MemoEdit)(form, "TextBox").Text)
         End Using
