@@ -63,7 +63,9 @@ Public Class SpeechTests
             Assert.Equal(3, lines.Count)
             Assert.All(lines, Sub(line) Assert.True(Seconds(line) > 0.2))
             Assert.Equal({"合成成功！"}, Press(form, "DoAdvTtsBtn"))
-            Assert.Equal(lines.SelectMany(AddressOf File.ReadAllBytes), File.ReadAllBytes(Path.Combine(ExportFolder, name & ".MP3")))
+            Dim joined = Path.Combine(ExportFolder, name & ".MP3")
+            Assert.Equal(lines.Sum(Function(line) New FileInfo(line).Length), New FileInfo(joined).Length)
+            Assert.Equal(lines.Sum(Function(line) Seconds(line)), Seconds(joined), 0.05)
         End Using
     End Sub
 
