@@ -13,4 +13,14 @@ Public Class StartTests
             Assert.Equal(2048, Find(Of MemoEdit)(form, "TxtBox").Properties.MaxLength)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub RegisterOpensBaidusSiteInTheBrowser()
+        Using form = OpenForm(), output As New StringWriter()
+            Console.SetOut(output)
+            Press(form, "DoRegisterUserBtn")
+            Console.SetOut(New StreamWriter(Console.OpenStandardOutput()) With {.AutoFlush = True})
+            Assert.Equal("Browser: opening http://ai.baidu.com/", output.ToString().Trim())
+        End Using
+    End Sub
 End Class
