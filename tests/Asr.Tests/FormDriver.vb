@@ -39,6 +39,16 @@ Public Module FormDriver
         Return Answering(Sub() Find(Of Button)(form, name).PerformClick(), fileNames)
     End Function
 
+    ''' <summary>Runs the action and returns what it printed to the console, as the stand-ins report there.</summary>
+    Public Function Printed(action As Action) As String
+        Using output As New StringWriter()
+            Console.SetOut(output)
+            action()
+            Console.SetOut(New StreamWriter(Console.OpenStandardOutput()) With {.AutoFlush = True})
+            Return output.ToString()
+        End Using
+    End Function
+
     ''' <summary>Sets the voice, speed and text, and adds the line through the form's own button.</summary>
     Public Sub AddLine(form As Form, voice As Integer, line As String, Optional speed As Integer = 5)
         Find(Of DevExpress.XtraEditors.ImageComboBoxEdit)(form, "perBox").SelectedIndex = voice

@@ -34,7 +34,7 @@ Public Class SpeechTests
     <Fact>
     Public Sub SimpleSynthesisWritesRealAudioThatPlaysAndStops()
         Dim name = Guid.NewGuid().ToString("N")
-        Using form = OpenForm(), output As New StringWriter()
+        Using form = OpenForm()
             Dim play = Find(Of PictureEdit)(form, "DoPlayBtn")
             Assert.Equal({"语音合成数据不能为空！"}, Raise(play, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
             Find(Of MemoEdit)(form, "TxtBox").Text = "你好，世界"
@@ -42,11 +42,11 @@ Public Class SpeechTests
             Assert.Equal({"合成成功！"}, Press(form, "DoTtsBtn"))
             Dim audio = Path.Combine(ExportFolder, name & ".MP3")
             Assert.True(Seconds(audio) > 0.5)
-            Console.SetOut(output)
-            Raise(play, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
-            Raise(play, "OnMouseClick", New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0))
-            Console.SetOut(New StreamWriter(Console.OpenStandardOutput()) With {.AutoFlush = True})
-            Assert.Matches($"WMPlayer: playing .*{name}\.MP3 \({New FileInfo(audio).Length} bytes\)\s+WMPlayer: stopped", output.ToString())
+            Dim output = Printed(Sub()
+                                     Raise(play, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+                                     Raise(play, "OnMouseClick", New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0))
+                                 End Sub)
+            Assert.Matches($"WMPlayer: playing .*{name}\.MP3 \({New FileInfo(audio).Length} bytes\)\s+WMPlayer: stopped", output)
         End Using
     End Sub
 

@@ -16,11 +16,8 @@ Public Class StartTests
 
     <Fact>
     Public Sub RegisterOpensBaidusSiteInTheBrowser()
-        Using form = OpenForm(), output As New StringWriter()
-            Console.SetOut(output)
-            Press(form, "DoRegisterUserBtn")
-            Console.SetOut(New StreamWriter(Console.OpenStandardOutput()) With {.AutoFlush = True})
-            Assert.Equal("Browser: opening http://ai.baidu.com/", output.ToString().Trim())
+        Using form = OpenForm()
+            Assert.Equal("Browser: opening http://ai.baidu.com/", Printed(Sub() Press(form, "DoRegisterUserBtn")).Trim())
         End Using
     End Sub
 End Class
