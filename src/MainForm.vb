@@ -147,7 +147,7 @@ Public Class MainForm
 
     Private Sub DoAddParamBtn_Click(sender As Object, e As EventArgs) Handles DoAddParamBtn.Click
 
-        tts = New UAI.MD_TTS
+        Dim tts As New UAI.MD_TTS
         tts.Txt = TxtBox.Text
         tts.per = perBox.EditValue
         tts.perStr = perBox.Text
@@ -223,7 +223,7 @@ Public Class MainForm
         End If
 
         Dim Baidu As New UAI.IM_BaiduAiPlat(Ai.app_id, Ai.app_key, Ai.secret_key)
-        Dim isfail As Boolean = False
+        Dim isfail As Boolean = True
 
         For Each item As TreeListNode In DataTree.Nodes
             ' This local tts hides the form field, so these files do not change what DoPlayBtn
@@ -250,7 +250,7 @@ Public Class MainForm
 
             tts.SaveFileName = SaveFileName
 
-            isfail = Baidu.DoTts(tts)
+            If Not Baidu.DoTts(tts) Then isfail = False
 
         Next
 
@@ -263,8 +263,7 @@ Public Class MainForm
     End Sub
 
     Private Sub DoPlayBtn_MouseClick(sender As Object, e As MouseEventArgs) Handles DoPlayBtn.MouseClick
-        ' Plays the form-level tts. The add, import and simple-synthesis handlers all replace it,
-        ' but only the simple-synthesis handler sets its SaveFileName.
+        ' Plays the form-level tts, which only the simple-synthesis handler sets.
         If tts Is Nothing Then
             ULog.IM_Log.Showlog("语音合成数据不能为空！", ULog.MsgType.Err)
             Exit Sub
@@ -377,7 +376,7 @@ Public Class MainForm
                     End Select
                     TxtBox.Text = TextByLine(1)
                     If perBox.Text = String.Empty Then Continue For
-                    tts = New UAI.MD_TTS
+                    Dim tts As New UAI.MD_TTS
                     tts.Txt = TxtBox.Text
                     tts.per = perBox.EditValue
                     tts.perStr = perBox.Text

@@ -66,6 +66,11 @@ Public Class SpeechTests
             Dim joined = Path.Combine(ExportFolder, name & ".MP3")
             Assert.Equal(lines.Sum(Function(line) New FileInfo(line).Length), New FileInfo(joined).Length)
             Assert.Equal(lines.Sum(Function(line) Seconds(line)), Seconds(joined), 0.05)
+            Press(form, "DoClearBtn")
+            AddLine(form, 0, "")
+            AddLine(form, 0, "四")
+            Find(Of ButtonEdit)(form, "SaveFileNameBox").Text = name
+            Assert.Equal({"合成失败！请检查配置文件是否配置正确！"}, Press(form, "DoAdvTtsByOneBtn"))
         End Using
     End Sub
 
