@@ -223,7 +223,7 @@ Public Class MainForm
         End If
 
         Dim Baidu As New UAI.IM_BaiduAiPlat(Ai.app_id, Ai.app_key, Ai.secret_key)
-        Dim isfail As Boolean = True
+        Dim isSuccess As Boolean = True
 
         For Each item As TreeListNode In DataTree.Nodes
             ' This local tts hides the form field, so these files do not change what DoPlayBtn
@@ -250,11 +250,11 @@ Public Class MainForm
 
             tts.SaveFileName = SaveFileName
 
-            If Not Baidu.DoTts(tts) Then isfail = False
+            If Not Baidu.DoTts(tts) Then isSuccess = False
 
         Next
 
-        If isfail = True Then
+        If isSuccess = True Then
             ULog.IM_Log.Showlog("合成成功！", ULog.MsgType.Information)
         Else
             ULog.IM_Log.Showlog("合成失败！请检查配置文件是否配置正确！", ULog.MsgType.Information)
