@@ -415,7 +415,7 @@ Public Class MainForm
         ULog.IM_Log.Showlog("修改成功！", ULog.MsgType.Information)
     End Sub
 
-    Private Sub DoRegisterUserBtn_Click_1(sender As Object, e As EventArgs) Handles DoRegisterUserBtn.Click
+    Private Sub DoRegisterUserBtn_Click(sender As Object, e As EventArgs) Handles DoRegisterUserBtn.Click
         Process.Start("http://ai.baidu.com/")
     End Sub
 End Class
