@@ -79,7 +79,7 @@ Public Class MainForm
         ' receives only the folder path.
         tts.SaveFileName = $"{UPath.IM_AppPath.GetPath}\Export\BaiDuAi\TtsOutPut\"
         UPath.IM_AppPath.IsExistAndCreate(tts.SaveFileName)
-        tts.SaveFileName &= $"{SaveFileNameBox.Text}"
+        tts.SaveFileName &= SaveFileNameBox.Text
         ' Maps aue to an extension: 3 is MP3, 4 and 5 are PCM, 6 is WAV, and any other value is
         ' MP3. For example, name "hello" with aue 6 gives "...\TtsOutPut\hello.WAV".
         Select Case tts.aue
@@ -187,7 +187,7 @@ Public Class MainForm
 
         SaveFileName = $"{UPath.IM_AppPath.GetPath}\Export\BaiDuAi\TtsOutPut\"
         UPath.IM_AppPath.IsExistAndCreate(SaveFileName)
-        SaveFileName &= $"{SaveFileNameBox.Text}"
+        SaveFileName &= SaveFileNameBox.Text
         ' The extension comes from the current aueBox value, not from each line's stored aue.
         Select Case CInt(aueBox.EditValue)
             Case 3
@@ -333,7 +333,7 @@ Public Class MainForm
 
         ' The "|" separator and UTF-8 encoding match what DoImportBtn splits on and reads.
         Dim Options As TextExportOptions = New TextExportOptions("|", System.Text.Encoding.UTF8, TextExportMode.Text)
-        DataTree.ExportToText($"{SaveFileName}", Options)
+        DataTree.ExportToText(SaveFileName, Options)
 
         ULog.IM_Log.Showlog("导出成功！", ULog.MsgType.Information)
 
